@@ -109,7 +109,7 @@ Public Class FrmMain
             'only if the driver is not in DasyLab.ini search for a empty slot
             index = 1
             If (fertig = False) Then
-                While (data2.Length > (index - 1))  'search available slot
+                While (data2.Length > index)  'search available slot
                     value = data2(index)
                     ' A slot counts only when its number matches the counter DLLslot, and it is
                     ' free when its line still holds the name DLAB_UXn.DLL for that same n. For

@@ -67,15 +67,34 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub InstallKeepsARegisteredIniAndFailsWithoutIni()
+    Public Sub InstallKeepsARegisteredIniFailsWithoutIniAndTellsOfNoFreeSlot()
         Dim registered = Text.Encoding.ASCII.GetBytes(Text.Encoding.ASCII.GetString(standIn).Replace("DLL3=DLAB_UX3.DLL", "DLL3=DT_DLAB_UX1.DLL"))
         Dim ini11 = Ini("/DASYLab/11.0.0/eng/DasyLab.ini", registered)
         Folder("/DASYLab 12.0")
-        Using form = Install("cbDL11", "cbDL12")
-            Assert.Equal(registered, IO.File.ReadAllBytes(ini11))
-            Assert.True(form.Controls("Pb3").Visible)
-            Assert.True(form.Controls("Pb41").Visible)
-            Assert.False(IO.File.Exists("/DASYLab 12.0/DT_Dlab_ux1.dll"))
+        Dim full = Text.Encoding.ASCII.GetBytes(Text.Encoding.ASCII.GetString(standIn).Replace("=DLAB_UX", "=OTHER"))
+        Dim ini13 = Ini("/DASYLab/13.0.0/eng/DasyLab.ini", full)
+        ' The message box is modal: this timer ticks inside its loop, notes its caption and closes it.
+        Dim noted As String = Nothing
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each open As Form In Application.OpenForms
+                        If TypeOf open IsNot FrmMain Then
+                            noted = open.Text
+                            open.Close()
+                            Exit For
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            Using form = Install("cbDL11", "cbDL12", "cbDL13")
+                Assert.Equal(registered, IO.File.ReadAllBytes(ini11))
+                Assert.True(form.Controls("Pb3").Visible)
+                Assert.True(form.Controls("Pb41").Visible)
+                Assert.False(IO.File.Exists("/DASYLab 12.0/DT_Dlab_ux1.dll"))
+                Assert.Equal("Information", noted)
+                Assert.Equal(full, IO.File.ReadAllBytes(ini13))
+            End Using
         End Using
     End Sub
 End Class
