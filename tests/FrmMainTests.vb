@@ -7,12 +7,11 @@ Public Class FrmMainTests
     Private ReadOnly made As New List(Of String)
     Private ReadOnly standIn As Byte() = IO.File.ReadAllBytes(IO.Path.Combine(AppContext.BaseDirectory, "DasyLab.ini"))
 
-    Private Function Folder(path As String) As String
+    Private Sub Folder(path As String)
         Dim top = "/" & path.Split("/"c)(1)
         If Not IO.Directory.Exists(top) Then made.Add(top)
         IO.Directory.CreateDirectory(path)
-        Return path
-    End Function
+    End Sub
 
     Private Function Ini(path As String, content As Byte()) As String
         Folder(IO.Path.GetDirectoryName(path))
