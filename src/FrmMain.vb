@@ -52,9 +52,9 @@ Public Class FrmMain
         Dim index0 As Long
         Try
             _streamWriter = New IO.StreamWriter(Path)
-            ' The last element of Data is never written. If the file ends with a line feed, that
+            ' Every element of Data is written. If the file ends with a line feed, the last
             ' element is the empty text after it.
-            While (Data.Length - 1) > index0
+            While Data.Length > index0
                 If index0 = index Then
                     Zeile = Data(index0).Split("=")
                     ' The old value, with any carriage return at its end, is dropped here, so
@@ -64,8 +64,9 @@ Public Class FrmMain
                     _streamWriter.WriteLine(Data(index0))
                 Else
                     ' Splitting on line feed leaves any carriage return at the end of each line,
-                    ' so the other lines get only a line feed back and keep their original ending.
-                    _streamWriter.Write(Data(index0) + Chr(10))
+                    ' so the other lines get only a line feed back, none after the last element,
+                    ' and keep their original ending.
+                    _streamWriter.Write(Data(index0) + If(index0 < Data.Length - 1, Chr(10), ""))
                 End If
                 index0 = index0 + 1
             End While
@@ -128,6 +129,7 @@ Public Class FrmMain
                 If (index = data2.Length) Then       'No empty slot !! 
                     MessageBox.Show("Unfortunately all additional drivers are in using!" + Chr(13) + "Please update the ini file manually." + Chr(13) + _
                                     "More information are available in the usermanual UMDTDriver.pdf", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Return False
                 End If
 
                 ' index is the position of the chosen slot line in data2, not the slot number.

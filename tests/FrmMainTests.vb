@@ -50,13 +50,16 @@ Public Class FrmMainTests
 
     <Fact>
     Public Sub InstallRegistersAndCopiesTheDriver()
-        Dim inis = {Ini("/DASYLab 9.0/DASYLab.ini", standIn), Ini("/DASYLab/10.0.0/ger/DasyLab.ini", standIn), Ini("/DASYLab/10.0.0/eng/DasyLab.ini", standIn)}
+        ' Version 9's ini has no line ending after its last line.
+        Dim unended = Ini("/DASYLab 9.0/DASYLab.ini", standIn.Take(standIn.Length - 2).ToArray())
+        Dim inis = {Ini("/DASYLab/10.0.0/ger/DasyLab.ini", standIn), Ini("/DASYLab/10.0.0/eng/DasyLab.ini", standIn)}
         Folder("/DASYLab 10.0")
         Using form = Install("CbDL9", "cbDL10")
             Dim expected = Text.Encoding.ASCII.GetString(standIn).Replace("DLL2=DLAB_UX2.DLL" & vbCrLf, "DLL2=DT_DLAB_UX1.DLL" & Environment.NewLine)
             For Each path In inis
                 Assert.Equal(expected, IO.File.ReadAllText(path))
             Next
+            Assert.Equal(expected.Remove(expected.Length - 2), IO.File.ReadAllText(unended))
             Assert.True(IO.File.Exists("/DASYLab 9.0/DT_Dlab_ux1.dll"))
             Assert.True(IO.File.Exists("/DASYLab 10.0/DT_Dlab_ux1.dll"))
             Assert.True(form.Controls("Pb1").Visible AndAlso form.Controls("Pb2").Visible)
@@ -92,6 +95,7 @@ Public Class FrmMainTests
                 Assert.True(form.Controls("Pb41").Visible)
                 Assert.False(IO.File.Exists("/DASYLab 12.0/DT_Dlab_ux1.dll"))
                 Assert.Equal("Information", noted)
+                Assert.True(form.Controls("Pb51").Visible)
                 Assert.Equal(full, IO.File.ReadAllBytes(ini13))
             End Using
         End Using
