@@ -43,32 +43,32 @@ Public Class FrmMain
     ''' </summary>
     ''' <param name="Path">Path to the ini file</param>
     ''' <param name="Data">All Lines of the ini File within string array</param>
-    ''' <param name="index">available slot number</param>
+    ''' <param name="index">position of the free slot's line in Data</param>
     ''' <returns>Boolean True when the process worked</returns>
     ''' <remarks>The ini file should not exceed a maximal size of 2 MB; read it in a string array and write it back.</remarks>
     Private Function WriteIni(ByVal Path As String, ByVal Data() As String, ByVal index As Long) As Boolean
         Dim _streamWriter As IO.StreamWriter
         Dim Zeile() As String
-        Dim index0 As Long
+        Dim lineIndex As Long
         Try
             _streamWriter = New IO.StreamWriter(Path)
             ' Every element of Data is written. If the file ends with a line feed, the last
             ' element is the empty text after it.
-            While Data.Length > index0
-                If index0 = index Then
-                    Zeile = Data(index0).Split("=")
+            While Data.Length > lineIndex
+                If lineIndex = index Then
+                    Zeile = Data(lineIndex).Split("=")
                     ' The old value, with any carriage return at its end, is dropped here, so
                     ' WriteLine supplies the full line ending. For example, "DLL2=DLAB_UX2.DLL"
                     ' becomes "DLL2=DT_DLAB_UX1.DLL".
-                    Data(index0) = Zeile(0) + "=DT_DLAB_UX1.DLL"
-                    _streamWriter.WriteLine(Data(index0))
+                    Data(lineIndex) = Zeile(0) + "=DT_DLAB_UX1.DLL"
+                    _streamWriter.WriteLine(Data(lineIndex))
                 Else
                     ' Splitting on line feed leaves any carriage return at the end of each line,
                     ' so the other lines get only a line feed back, none after the last element,
                     ' and keep their original ending.
-                    _streamWriter.Write(Data(index0) + If(index0 < Data.Length - 1, Chr(10), ""))
+                    _streamWriter.Write(Data(lineIndex) + If(lineIndex < Data.Length - 1, Chr(10), ""))
                 End If
-                index0 = index0 + 1
+                lineIndex = lineIndex + 1
             End While
             _streamWriter.Close()
             Return True
@@ -88,18 +88,18 @@ Public Class FrmMain
         Dim data, value As String
         Dim index As Long = 0
         Dim fertig As Boolean = False
-        Dim data2() As String
+        Dim lines() As String
         DLLslot = 1
 
         Try
             _stream = New IO.StreamReader(Path)
             data = _stream.ReadToEnd
-            data2 = data.Split(Chr(10))
+            lines = data.Split(Chr(10))
             _stream.Close()
 
             'check if the driver is installed in the DasyLab.ini
-            While (data2.Length > index)
-                value = data2(index)
+            While (lines.Length > index)
+                value = lines(index)
                 If (value.IndexOf("DT_DLAB_UX1.DLL") > -1) Then
                     fertig = True
                     Exit While      'found it and leaving
@@ -110,8 +110,8 @@ Public Class FrmMain
             'only if the driver is not in DasyLab.ini search for a empty slot
             index = 1
             If (fertig = False) Then
-                While (data2.Length > index)  'search available slot
-                    value = data2(index)
+                While (lines.Length > index)  'search available slot
+                    value = lines(index)
                     ' A slot counts only when its number matches the counter DLLslot, and it is
                     ' free when its line still holds the name DLAB_UXn.DLL for that same n. For
                     ' example, with DLL1=ABC.DLL and DLL2=DLAB_UX2.DLL, slot 1 moves the counter
@@ -126,15 +126,15 @@ Public Class FrmMain
                     index = index + 1
                 End While
 
-                If (index = data2.Length) Then       'No empty slot !! 
+                If (index = lines.Length) Then       'No empty slot !! 
                     MessageBox.Show("Unfortunately all additional drivers are in using!" + Chr(13) + "Please update the ini file manually." + Chr(13) + _
                                     "More information are available in the usermanual UMDTDriver.pdf", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return False
                 End If
 
-                ' index is the position of the chosen slot line in data2, not the slot number.
+                ' index is the position of the chosen slot line in lines, not the slot number.
                 ' WriteIni keeps that line's key and replaces only its value.
-                fertig = WriteIni(Path, data2, index)
+                fertig = WriteIni(Path, lines, index)
                 If Not fertig Then
                     MessageBox.Show("Error during modifing!" + Chr(13) + "Please update the ini file manually." + Chr(13) + _
                                     "More information are available in the usermanual UMDTDriver.pdf", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
