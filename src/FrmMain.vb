@@ -172,8 +172,7 @@ Public Class FrmMain
                     Path = Path + "\DASYLab 9.0\DASYLab.ini"
 
                     If IO.File.Exists(Path) Then
-                        fertig = ReadOutIni(Path)
-                        Return fertig
+                        Return ReadOutIni(Path)
                     Else
                         Return False
                     End If
