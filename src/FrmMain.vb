@@ -11,7 +11,7 @@ Public Class FrmMain
 
             'first check if the needed file DT_Dlab_ux1.dll exists.
             If Not IO.File.Exists(SourcePath) Then
-                MessageBox.Show("An Error is occuring during the initialization!" + Chr(13) + "Appliation stops", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("An Error is occuring during the initialization!" + vbCr + "Appliation stops", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ' End stops the process at once, so no code after this check runs without the
                 ' source DLL.
                 Application.Exit()
@@ -32,7 +32,7 @@ Public Class FrmMain
 
             'everything is prepared; then Form should be ready to use.
         Catch ex As Exception
-            MessageBox.Show("An Error is occuring during the initialization!" + Chr(13) + "Appliation stops", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("An Error is occuring during the initialization!" + vbCr + "Appliation stops", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Application.Exit()
             End
         End Try
@@ -66,7 +66,7 @@ Public Class FrmMain
                     ' Splitting on line feed leaves any carriage return at the end of each line,
                     ' so the other lines get only a line feed back, none after the last element,
                     ' and keep their original ending.
-                    _streamWriter.Write(Data(lineIndex) + If(lineIndex < Data.Length - 1, Chr(10), ""))
+                    _streamWriter.Write(Data(lineIndex) + If(lineIndex < Data.Length - 1, vbLf, ""))
                 End If
                 lineIndex = lineIndex + 1
             End While
@@ -94,7 +94,7 @@ Public Class FrmMain
         Try
             _stream = New IO.StreamReader(Path)
             data = _stream.ReadToEnd
-            lines = data.Split(Chr(10))
+            lines = data.Split(vbLf)
             _stream.Close()
 
             'check if the driver is installed in the DasyLab.ini
@@ -127,7 +127,7 @@ Public Class FrmMain
                 End While
 
                 If (index = lines.Length) Then       'No empty slot !! 
-                    MessageBox.Show("Unfortunately all additional drivers are in using!" + Chr(13) + "Please update the ini file manually." + Chr(13) + _
+                    MessageBox.Show("Unfortunately all additional drivers are in using!" + vbCr + "Please update the ini file manually." + vbCr + _
                                     "More information are available in the usermanual UMDTDriver.pdf", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return False
                 End If
@@ -136,7 +136,7 @@ Public Class FrmMain
                 ' WriteIni keeps that line's key and replaces only its value.
                 fertig = WriteIni(Path, lines, index)
                 If Not fertig Then
-                    MessageBox.Show("Error during modifing!" + Chr(13) + "Please update the ini file manually." + Chr(13) + _
+                    MessageBox.Show("Error during modifing!" + vbCr + "Please update the ini file manually." + vbCr + _
                                     "More information are available in the usermanual UMDTDriver.pdf", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
@@ -371,7 +371,7 @@ Public Class FrmMain
             cbDL13.Checked = False
 
         Catch ex As Exception
-            MessageBox.Show("Error during installation." + Chr(13) + "Installation aborted!", "Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error during installation." + vbCr + "Installation aborted!", "Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' This is outside the Try, so the button is enabled again even after an exception.
